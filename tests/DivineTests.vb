@@ -60,7 +60,8 @@ Public Class DivineTests
         Assert.Fail("eight letters typed and no new row")
     End Sub
 
-    ' MsgBox is modal: this timer runs in the box's own message loop, reads the box and closes it.
+    ' MsgBox is modal: this timer runs in the box's own message loop, hands the box over (Mono's
+    ' MessageBoxForm keeps its text in msgbox_text) and closes it.
     Private Shared Sub DismissNextBox(seen As Action(Of Form))
         Dim closer As New Timer With {.Interval = 50}
         AddHandler closer.Tick,
