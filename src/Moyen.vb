@@ -1835,11 +1835,11 @@ Public Class moyen
     ''' <summary>
     ''' Each tick drains the bar by a step that grows as the interval shrinks, so ticks get both
     ''' faster and larger. The step is 13 above 70 ms, 15 from 51 to 70, 17 from 31 to 50 and 20
-    ''' from 2 to 30. At 97 ms, 76 ticks (about 7.4 s) take 1000 down to 12. At 70 ms, 66 ticks
+    ''' from 1 to 30. At 97 ms, 76 ticks (about 7.4 s) take 1000 down to 12. At 70 ms, 66 ticks
     ''' (about 4.6 s) take it down to 10.
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        If Timer1.Interval > 1 Then
+        If Timer1.Interval > 0 Then
             If Timer1.Interval > 70 Then
                 ProgressBar1.Value = ProgressBar1.Value - 13
             End If
@@ -1849,7 +1849,7 @@ Public Class moyen
             If Timer1.Interval <= 50 And Timer1.Interval > 30 Then
                 ProgressBar1.Value = ProgressBar1.Value - 17
             End If
-            If Timer1.Interval <= 30 And Timer1.Interval > 1 Then
+            If Timer1.Interval <= 30 And Timer1.Interval > 0 Then
                 ProgressBar1.Value = ProgressBar1.Value - 20
             End If
             If Timer1.Interval <= 0 Then

@@ -1851,12 +1851,12 @@ Public Class difficile
     ''' Drains the bar once per tick, and the step grows as Timer1.Interval shrinks. Later rows
     ''' therefore lose time both from more frequent ticks and from bigger steps. Since the interval
     ''' moves in steps of 3 from 97, the values seen in each band are 97..73 (step 15), 70..52 (step
-    ''' 17), 49..31 (step 19) and 28..4 (step 22). Worked numbers: at 97 ms, 1000 − 15 × 66 = 10, so
+    ''' 17), 49..31 (step 19) and 28..1 (step 22). Worked numbers: at 97 ms, 1000 − 15 × 66 = 10, so
     ''' the first row lasts 66 ticks, about 6.4 s. At 28 ms, 22 per tick needs 45 ticks, about 1.3
     ''' s.
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        If Timer1.Interval > 1 Then
+        If Timer1.Interval > 0 Then
             If Timer1.Interval > 70 Then
                 ProgressBar1.Value = ProgressBar1.Value - 15
             End If
@@ -1866,7 +1866,7 @@ Public Class difficile
             If Timer1.Interval <= 50 And Timer1.Interval > 30 Then
                 ProgressBar1.Value = ProgressBar1.Value - 19
             End If
-            If Timer1.Interval <= 30 And Timer1.Interval > 1 Then
+            If Timer1.Interval <= 30 And Timer1.Interval > 0 Then
                 ProgressBar1.Value = ProgressBar1.Value - 22
             End If
             If Timer1.Interval <= 0 Then

@@ -1864,8 +1864,8 @@ Public Class facile
     ''' both from more frequent ticks and from bigger steps.
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        If Timer1.Interval > 1 Then
-            ' Steps by interval band: above 70 ms, 7 per tick; 51 to 70, 9; 31 to 50, 13; 2 to 30,
+        If Timer1.Interval > 0 Then
+            ' Steps by interval band: above 70 ms, 7 per tick; 51 to 70, 9; 31 to 50, 13; 1 to 30,
             ' 16. A full bar must lose 980 units to reach the threshold below. At 97 ms that takes
             ' 140 ticks, about 13.6 s; at 70 ms, 109 ticks, about 7.6 s; at 49 ms, 76 ticks, about
             ' 3.7 s; at 28 ms, 62 ticks, about 1.7 s. These are nominal figures; the Windows Forms
@@ -1873,7 +1873,7 @@ Public Class facile
             If Timer1.Interval > 70 Then ProgressBar1.Value = ProgressBar1.Value - 7
             If Timer1.Interval <= 70 And Timer1.Interval > 50 Then ProgressBar1.Value = ProgressBar1.Value - 9
             If Timer1.Interval <= 50 And Timer1.Interval > 30 Then ProgressBar1.Value = ProgressBar1.Value - 13
-            If Timer1.Interval <= 30 And Timer1.Interval > 1 Then ProgressBar1.Value = ProgressBar1.Value - 16
+            If Timer1.Interval <= 30 And Timer1.Interval > 0 Then ProgressBar1.Value = ProgressBar1.Value - 16
             If Timer1.Interval <= 0 Then Timer1.Interval = 1
             ' The 20 floor keeps Value from going negative. The check runs after every step, so
             ' before a step Value is at least 21, and the largest step, 16, leaves at least 5.

@@ -2172,13 +2172,12 @@ Public Class impossible
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
 
-        ' The whole body runs only while Interval is above 1. From the default 100, ALPHA brings
-        ' Interval to exactly 1 on round 33. From then on this handler neither drains the bar nor
-        ' reaches the loss check.
-        If Timer1.Interval > 1 Then
+        ' Interval is never below 1, so the whole body runs on every tick, also from round 33 on,
+        ' when ALPHA has brought it from the default 100 to exactly 1.
+        If Timer1.Interval > 0 Then
             ' The step depends on the interval, and the interval is 100 − 3n in round n. Rounds
             ' 1–9 (97 to 73 ms) use 17, rounds 10–16 (70 to 52) use 19, rounds 17–23 (49 to 31)
-            ' use 22 and rounds 24–32 (28 to 4) use 25. Round 1 takes 58 ticks of 97 ms, about 5.6
+            ' use 22 and rounds 24 on (28 to 1) use 25. Round 1 takes 58 ticks of 97 ms, about 5.6
             ' s. Round 24 takes 40 ticks of 28 ms, about 1.1 s.
             If Timer1.Interval > 70 Then
                 ProgressBar1.Value = ProgressBar1.Value - 17
@@ -2189,7 +2188,7 @@ Public Class impossible
             If Timer1.Interval <= 50 And Timer1.Interval > 30 Then
                 ProgressBar1.Value = ProgressBar1.Value - 22
             End If
-            If Timer1.Interval <= 30 And Timer1.Interval > 1 Then
+            If Timer1.Interval <= 30 And Timer1.Interval > 0 Then
                 ProgressBar1.Value = ProgressBar1.Value - 25
             End If
             If Not Timer1.Interval > 0 Then

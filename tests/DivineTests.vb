@@ -9,7 +9,7 @@ Public Class DivineTests
     Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
     ' Menu button, level form, then its drain per tick for intervals above 70, 51 to 70, 31 to 50
-    ' and 2 to 30 ms.
+    ' and 1 to 30 ms.
     Public Shared ReadOnly Levels As New TheoryData(Of String, String, Integer, Integer, Integer, Integer) From {
         {"Button1", "facile", 7, 9, 13, 16},
         {"Button2", "moyen", 13, 15, 17, 20},
@@ -158,7 +158,7 @@ Public Class DivineTests
         For interval = 97 To 1 Step -3
             Assert.Equal(interval, Timer1(level).Interval)
             Tick(level)
-            Dim drain = If(interval > 70, step1, If(interval > 50, step2, If(interval > 30, step3, If(interval > 1, step4, 0))))
+            Dim drain = If(interval > 70, step1, If(interval > 50, step2, If(interval > 30, step3, step4)))
             Assert.Equal(1000 - drain, Bar(level).Value)
             TypeRow(level)
         Next
