@@ -121,7 +121,7 @@ Public Class DivineTests
     End Sub
 
     <Fact>
-    Public Sub XLeavesTheRoundForTheMenuAndTheLevelStartsAgainFresh()
+    Public Sub XOrTheCloseBoxLeavesTheRoundForTheMenuAndTheLevelStartsAgainFresh()
         Dim menu = Start()
         Dim level = Open(menu, "Button1", "facile")
         TypeRow(level)
@@ -135,6 +135,10 @@ Public Class DivineTests
         Assert.Equal(97, Timer1(again).Interval)
         Assert.Equal(1000, Bar(again).Value)
         Assert.All(Labels(again), Sub(l) Assert.True(l.Visible))
+
+        ' The window manager's close box closes the form as Close does.
+        again.Close()
+        Assert.True(menu.Visible)
     End Sub
 
     <Theory, MemberData(NameOf(Levels))>
