@@ -4,26 +4,24 @@
 ''' </summary>
 Public Class Form1
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        facile.Show()
-        AddHandler facile.FormClosed, AddressOf Level_FormClosed
-        Me.Hide()
+        OpenLevel(facile)
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        moyen.Show()
-        AddHandler moyen.FormClosed, AddressOf Level_FormClosed
-        Me.Hide()
+        OpenLevel(moyen)
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        difficile.Show()
-        AddHandler difficile.FormClosed, AddressOf Level_FormClosed
-        Me.Hide()
+        OpenLevel(difficile)
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        impossible.Show()
-        AddHandler impossible.FormClosed, AddressOf Level_FormClosed
+        OpenLevel(impossible)
+    End Sub
+
+    Private Sub OpenLevel(level As Form)
+        level.Show()
+        AddHandler level.FormClosed, AddressOf Level_FormClosed
         Me.Hide()
     End Sub
 
