@@ -20,7 +20,7 @@ Public Class moyen
     ''' The timer starts before the first row is dealt. ALPHA runs to the end before any tick can be
     ''' handled, so the first tick already sees a full bar and the 97 ms interval.
     ''' </summary>
-    Private Sub facile_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub moyen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Timer1.Start()
         ALPHABET()
         ALPHA()

@@ -26,7 +26,7 @@ Public Class difficile
     ''' ms. ALPHA then lowers it to 97 before play begins. The designer's "W" placeholder text in
     ''' every label is replaced here, before any key can arrive.
     ''' </summary>
-    Private Sub facile_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub difficile_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Timer1.Start()
         ALPHABET()
         ALPHA()

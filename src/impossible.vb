@@ -25,7 +25,7 @@ Public Class impossible
     ''' before the first tick. Load runs before the form is first shown, so the designer's
     ''' placeholder "W" labels are replaced before anyone sees them.
     ''' </summary>
-    Private Sub facile_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub impossible_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Timer1.Start()
         ALPHABET()
         ALPHA()
