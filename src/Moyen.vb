@@ -1874,6 +1874,6 @@ Public Class moyen
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs)
-        MsgBox(CStr(lettreactuel))
+        MsgBox(lettreactuel)
     End Sub
 End Class

@@ -1892,8 +1892,6 @@ Public Class difficile
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs)
-        Dim Avance As String
-        Avance = lettreactuel
-        MsgBox(Avance)
+        MsgBox(lettreactuel)
     End Sub
 End Class

@@ -1894,9 +1894,7 @@ Public Class facile
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs)
-        Dim variabletest As String
-        variabletest = lettreactuel
-        MsgBox(variabletest)
+        MsgBox(lettreactuel)
     End Sub
 
 End Class
