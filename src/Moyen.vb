@@ -26,9 +26,9 @@ Public Class moyen
         ALPHA()
     End Sub
     Public Sub ALPHA()
-        ' 1000 is the bar's Maximum in the designer, and setting a higher value throws. The bar
-        ' refills on every new row, so time left over does not carry forward.
-        ProgressBar1.Value = 1000
+        ' The bar refills to its Maximum (1000 in the designer) on every new row, so time left over
+        ' does not carry forward.
+        ProgressBar1.Value = ProgressBar1.Maximum
         ALPHABET()
         ' Without this reset the key handler would keep testing position 8 against the new row,
         ' and the first seven labels could never be cleared.

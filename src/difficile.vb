@@ -38,9 +38,8 @@ Public Class difficile
     ''' always checked against Label1.
     ''' </summary>
     Sub ALPHA()
-        ' 1000 equals ProgressBar1.Maximum as set in the designer. A Value above Maximum would
-        ' throw, so both numbers have to change together.
-        ProgressBar1.Value = 1000
+        ' Refills the bar to ProgressBar1.Maximum, 1000 as set in the designer.
+        ProgressBar1.Value = ProgressBar1.Maximum
         ALPHABET()
 
         lettreactuel = 1

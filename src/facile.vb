@@ -37,9 +37,8 @@ Public Class facile
     ''' call counts as one row for the speed-up at the end.
     ''' </summary>
     Sub ALPHA()
-        ' Refills the bar. 1000 equals the designer's Maximum; a value above Maximum would throw
-        ' ArgumentOutOfRangeException.
-        ProgressBar1.Value = 1000
+        ' Refills the bar to the designer's Maximum, 1000.
+        ProgressBar1.Value = ProgressBar1.Maximum
         ALPHABET()
         ' Reset before the next key is handled, so it is matched against Label1 of the new row.
         lettreactuel = 1

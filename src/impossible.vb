@@ -39,7 +39,7 @@ Public Class impossible
     Sub ALPHA()
         ' The bar is set back to its Maximum of 1000 at the start of every round. Together with
         ' one step per round, this gives the end values listed in Timer1_Tick.
-        ProgressBar1.Value = 1000
+        ProgressBar1.Value = ProgressBar1.Maximum
 
         ALPHABET()
         lettreactuel = 1
